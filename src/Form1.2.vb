@@ -1,0 +1,6 @@
+Imports System.IO.Ports
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+
+End Class

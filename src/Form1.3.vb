@@ -77,9 +77,9 @@ Partial Public Class Form1
         Lb_com2.Text = 0
         Lb_com3.Text = 0
         ' Image.FromFile throws if the images folder is absent beside the executable.
-        COM_Bt.Image = Image.FromFile(Application.StartupPath & "\images\off2.gif")
+        COM_Bt.Image = Image.FromFile(Application.StartupPath & "/images/off2.gif")
 
-        Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "\images\off2.gif")
+        Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "/images/off2.gif")
 
         Tx_zidou.Text = "停　止"
         Tx_zidou.ForeColor = Color.Red
@@ -291,7 +291,7 @@ Partial Public Class Form1
             Try
                 F_Tx1.Text = 1
                 SerialPort1.Open()
-                COM_Bt.Image = Image.FromFile(Application.StartupPath & "\images\on2.gif")
+                COM_Bt.Image = Image.FromFile(Application.StartupPath & "/images/on2.gif")
                 Com_Tx.Text = Lb_com3.Text & " で通信中"
                 Com_Tx.ForeColor = Color.Blue
                 ' Arms the no-answer count in Com_T1_Tick from zero.
@@ -300,7 +300,7 @@ Partial Public Class Form1
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "エラー")
-                COM_Bt.Image = Image.FromFile(Application.StartupPath & "\images\off2.gif")
+                COM_Bt.Image = Image.FromFile(Application.StartupPath & "/images/off2.gif")
             End Try
         ElseIf SerialPort1.IsOpen Then
             ' With the port already open, only F_Tx1 is cleared. The port stays open.

@@ -5,14 +5,6 @@ Partial Public Class Form1
     Public Delegate Sub MyDelegate2()
 
     ''' <summary>
-    ''' Returns 0 when MCI accepts the command; callers check only the open result.
-    ''' </summary>
-    Private Declare Auto Function mciSendString Lib "winmm.dll" _
-(ByVal command As String, ByVal buffer As System.Text.StringBuilder, _
-ByVal bufferSize As Integer, ByVal hwndCallback As IntPtr) As Integer
-
-
-    ''' <summary>
     ''' Runs one step per call and advances Au_PGNo1 only when that step is complete, so a waiting
     ''' step simply runs again on the next call. An unknown command, or a data value that no branch
     ''' handles, leaves PGNo unchanged and the run stays on that step.
@@ -153,7 +145,7 @@ ByVal bufferSize As Integer, ByVal hwndCallback As IntPtr) As Integer
             Catch ex As Exception
                 Lb_PowA.Text = 0
                 AutoStartF.Text = 0
-                Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "\images\off2.gif")
+                Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "/images/off2.gif")
                 MsgBox("MP3ファイルが取込みできませんでした", , "エラー")
             End Try
 
@@ -191,7 +183,7 @@ ByVal bufferSize As Integer, ByVal hwndCallback As IntPtr) As Integer
             ' Unlike a manual stop, reaching the end leaves Lb_PowA at its last value.
             If PGNo = Pr_LSIZE Then '''終了
                 AutoStartF.Text = 0 '制御停止
-                Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "\images\off2.gif")
+                Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "/images/off2.gif")
                 Tx_zidou.Text = "停　止"
                 Tx_zidou.ForeColor = Color.Red
             End If
@@ -327,14 +319,14 @@ ByVal bufferSize As Integer, ByVal hwndCallback As IntPtr) As Integer
             Au_PGNo1.Text = 0
             AutoStartF.Text = 1
             Au_C1.Text = 0
-            Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "\images\on2.gif")
+            Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "/images/on2.gif")
             Tx_zidou.Text = "自動運転"
             Tx_zidou.ForeColor = Color.Blue
         ElseIf AutoStartF.Text = 1 Then
             ' A manual stop also drops Lb_PowA to 0.
             Lb_PowA.Text = 0
             AutoStartF.Text = 0
-            Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "\images\off2.gif")
+            Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "/images/off2.gif")
             Tx_zidou.Text = "停　止"
             Tx_zidou.ForeColor = Color.Red
         End If

@@ -697,6 +697,7 @@ Partial Class Form1
         '
         Me.Program_List.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Program_List.FormattingEnabled = True
+        Me.Program_List.DisplayMember = "Name"
         Me.Program_List.ItemHeight = 12
         Me.Program_List.Location = New System.Drawing.Point(10, 170)
         Me.Program_List.Name = "Program_List"
@@ -1545,6 +1546,7 @@ Partial Class Form1
         Me.ListBox2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ListBox2.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.ListBox2.FormattingEnabled = True
+        Me.ListBox2.DisplayMember = "Name"
         Me.ListBox2.ItemHeight = 12
         Me.ListBox2.Location = New System.Drawing.Point(10, 30)
         Me.ListBox2.Name = "ListBox2"

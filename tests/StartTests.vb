@@ -15,6 +15,16 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub ApplicationStartsWithForm1()
+        Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Dim application As Object = Activator.CreateInstance(GetType(WindowsApplication1.Form1).Assembly.GetType("WindowsApplication1.My.MyApplication"))
+        application.GetType().GetMethod("OnCreateMainForm", Hidden).Invoke(application, Nothing)
+        Using main As Form = CType(application.GetType().GetProperty("MainForm", Hidden).GetValue(application), Form)
+            Assert.IsType(Of WindowsApplication1.Form1)(main)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PortListIsRebuiltWhenThePortCountChanges()
         Using board As New Board()
             Dim ports As ListBox = board.Item(Of ListBox)("COM_List")

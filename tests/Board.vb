@@ -45,24 +45,25 @@ Public Class Board
         Next
     End Sub
 
-    ''' <summary>Runs the action and answers the message box that it shows; returns its text, or Nothing.</summary>
+    ''' <summary>Runs the action; returns the text of the last message box that it showed, or Nothing.</summary>
     Public Function Answered(action As Action) As String
-        Dim seen As String = Nothing
-        Using answer As New Timer With {.Interval = 50}
-            AddHandler answer.Tick, Sub()
-                                        For Each box As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                            Dim text As FieldInfo = box.GetType().GetField("msgbox_text", Hidden)
-                                            If text IsNot Nothing Then
-                                                seen = CStr(text.GetValue(box))
-                                                box.Close()
-                                            End If
-                                        Next
-                                    End Sub
-            answer.Start()
-            action()
-        End Using
-        Return seen
+        message = Nothing
+        action()
+        Return message
     End Function
+
+    ''' <summary>Answers each message box that the form shows, so that none waits for a person.</summary>
+    Private Sub Answer(sender As Object, e As EventArgs) Handles answering.Tick
+        For Each box As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            Dim text As FieldInfo = box.GetType().GetField("msgbox_text", Hidden)
+            If text IsNot Nothing Then
+                message = CStr(text.GetValue(box))
+                box.Close()
+            End If
+        Next
+    End Sub
+    WithEvents answering As New Timer With {.Interval = 50, .Enabled = True}
+    Dim message As String
 
     ''' <summary>Selects the test port in the port list by a click, and connects.</summary>
     Public Function Connect() As SerialPort
@@ -101,6 +102,7 @@ Public Class Board
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Form.Dispose()
+        answering.Dispose()
         written.ForEach(AddressOf IO.File.Delete)
     End Sub
 End Class

@@ -100,6 +100,9 @@ Public Class Board
         Return Enumerable.Range(0, 6).Select(Function(i) CByte(other.ReadByte())).ToArray()
     End Function
 
+    ''' <summary>The MCI command string call that the program's sound goes through.</summary>
+    Public Declare Function mciSendString Lib "winmm.dll" (command As String, buffer As Text.StringBuilder, bufferSize As Integer, hwndCallback As IntPtr) As Integer
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Form.Dispose()
         answering.Dispose()

@@ -44,8 +44,6 @@ Public Class ProgramTests
         End Using
     End Sub
 
-    Private Declare Function mciSendString Lib "winmm.dll" (command As String, buffer As Text.StringBuilder, bufferSize As Integer, hwndCallback As IntPtr) As Integer
-
     Shared Function Ticked(board As Board, Optional ticks As Integer = 1) As String
         board.Raise("Tx_T1_Tick", ticks)
         Return board("Au_PGNo1").Text
@@ -83,8 +81,8 @@ Public Class ProgramTests
             Assert.Equal("10", Ticked(board))
 
             Ticked(board)
-            Assert.Equal(0, mciSendString("play MediaFile", Nothing, 0, IntPtr.Zero))
-            mciSendString("close MediaFile", Nothing, 0, IntPtr.Zero)
+            Assert.Equal(0, Board.mciSendString("play MediaFile", Nothing, 0, IntPtr.Zero))
+            Board.mciSendString("close MediaFile", Nothing, 0, IntPtr.Zero)
             Assert.Equal("0", board("AutoStartF").Text)
             Assert.Equal("停　止", board("Tx_zidou").Text)
             Assert.Equal("52", board("Lb_PowA").Text)

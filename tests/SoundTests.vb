@@ -1,6 +1,4 @@
 Public Class SoundTests
-    Private Declare Function mciSendString Lib "winmm.dll" (command As String, buffer As Text.StringBuilder, bufferSize As Integer, hwndCallback As IntPtr) As Integer
-
     <Fact>
     Public Sub PlayOpensAndPlaysTheSelectedFileAndStopClosesIt()
         Using board As New Board()
@@ -8,9 +6,9 @@ Public Class SoundTests
 
             board.Item(Of ListBox)("ListBox2").SelectedIndex = 0
             board.Item(Of Button)("Bt_PP").PerformClick()
-            Assert.Equal(0, mciSendString("play MediaFile", Nothing, 0, IntPtr.Zero))
+            Assert.Equal(0, Board.mciSendString("play MediaFile", Nothing, 0, IntPtr.Zero))
             board.Item(Of Button)("Bt_PS").PerformClick()
-            Assert.NotEqual(0, mciSendString("play MediaFile", Nothing, 0, IntPtr.Zero))
+            Assert.NotEqual(0, Board.mciSendString("play MediaFile", Nothing, 0, IntPtr.Zero))
         End Using
     End Sub
 End Class

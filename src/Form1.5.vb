@@ -315,10 +315,12 @@ Partial Public Class Form1
             Exit Sub
         End If
         If AutoStartF.Text = 0 Then
-            ' Starting always restarts from the first step with the wait counter cleared.
+            ' Starting always restarts from the first step with the wait counter and the "pi" phase
+            ' cleared.
             Au_PGNo1.Text = 0
             AutoStartF.Text = 1
             Au_C1.Text = 0
+            au_pf.Text = 0
             Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "/images/on2.gif")
             Tx_zidou.Text = "自動運転"
             Tx_zidou.ForeColor = Color.Blue

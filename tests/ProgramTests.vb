@@ -105,6 +105,19 @@ Public Class ProgramTests
             Assert.Equal("0", board("AutoStartF").Text)
             Assert.Equal("0", board("Lb_PowA").Text)
             Assert.Equal("停　止", board("Tx_zidou").Text)
+
+            board.Write("turnout.csv", "pi,a1", ";,moved")
+            board.Item(Of Button)("Bt_Re1").PerformClick()
+            board.Load("turnout.csv")
+            board.Item(Of Button)("Bt_AutoStart").PerformClick()
+            Ticked(board)
+            board("Rbit11_2").Text = "1"
+            Assert.Equal("0", Ticked(board))
+            board.Item(Of Button)("Bt_AutoStart").PerformClick()
+            board("Rbit11_2").Text = "0"
+            board.Item(Of Button)("Bt_AutoStart").PerformClick()
+            Assert.Equal("0", Ticked(board))
+            Assert.Equal("1", Ticked(board))
         End Using
     End Sub
 

@@ -352,6 +352,7 @@ Partial Public Class Form1
         '行と列を記憶し配列後でindex［］にて抽出を行う
         'リープでカウント全数(gyou,retu) を変換する（配列定義で引かれる関係で手動)
 
+        Dim Pa_tf As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
         Try
             Dim Pro_Namae As String = Program_Name.Text
             ' The selected list text is joined onto this relative path, so it must be the bare
@@ -362,8 +363,6 @@ Partial Public Class Form1
             Dim Pa_aryRead As String()      'readfields用の文字配列 列数は0からカウント
             Dim Pa_gyou As Integer          'csv行数カウント用
             Dim Pa_retu As Integer          '列数
-
-            Dim Pa_tf As Microsoft.VisualBasic.FileIO.TextFieldParser
 
             ' Scripts are decoded as Shift_JIS.
             Pa_tf = New Microsoft.VisualBasic.FileIO.TextFieldParser(Pro_FilePath, System.Text.Encoding.GetEncoding("Shift_JIS"))
@@ -559,6 +558,7 @@ Partial Public Class Form1
 
 
         Catch ex As Exception
+            If Pa_tf IsNot Nothing Then Pa_tf.Close()
             MsgBox("記述エラーにより読込不可(分割(ｶﾝﾏ)不良)", , "エラー")
             Exit Sub
         End Try

@@ -122,11 +122,8 @@ Partial Public Class Form1
 
     Private Sub Henkan10_2()
         Dim Data9 As Integer = Henkan2_in.Text
-        ' The binary digits are stored back into an Integer, so 5 becomes the number 101. This
-        ' holds only for inputs from 0 to 1023, because longer digit strings exceed the Integer
-        ' range.
-        Data9 = System.Convert.ToString(Data9, 2)
-        Dim Data8 As String = Data9
+        ' The binary digits are kept as a string, so 5 becomes "101".
+        Dim Data8 As String = System.Convert.ToString(Data9, 2)
 
         ' Inputs from 0 to 255 give eight digits. Larger values give longer strings, which PadLeft
         ' leaves unchanged.

@@ -291,7 +291,9 @@ Partial Public Class Form1
             Try
                 F_Tx1.Text = 1
                 SerialPort1.Open()
+                Dim OldImage As Image = COM_Bt.Image
                 COM_Bt.Image = Image.FromFile(Application.StartupPath & "/images/on2.gif")
+                OldImage.Dispose()
                 Com_Tx.Text = Lb_com3.Text & " で通信中"
                 Com_Tx.ForeColor = Color.Blue
                 ' Arms the no-answer count in Com_T1_Tick from zero.
@@ -300,7 +302,9 @@ Partial Public Class Form1
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "エラー")
+                Dim OldImage As Image = COM_Bt.Image
                 COM_Bt.Image = Image.FromFile(Application.StartupPath & "/images/off2.gif")
+                OldImage.Dispose()
             End Try
         ElseIf SerialPort1.IsOpen Then
             ' With the port already open, only F_Tx1 is cleared. The port stays open.

@@ -20,7 +20,9 @@ Partial Public Class Form1
         If F_Tx1.Text = 0 Then
             ' This runs on every tick while F_Tx1 is 0, so the image load, the port close and the
             ' stopped display repeat each tick.
+            Dim OldImage As Image = COM_Bt.Image
             COM_Bt.Image = Image.FromFile(Application.StartupPath & "/images/off2.gif")
+            OldImage.Dispose()
             Try
                 SerialPort1.Close()                 '念のためクローズ
                 Com_Tx.Text = "停　止"

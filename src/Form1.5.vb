@@ -145,7 +145,9 @@ Partial Public Class Form1
             Catch ex As Exception
                 Lb_PowA.Text = 0
                 AutoStartF.Text = 0
+                Dim OldImage As Image = Bt_AutoStart.Image
                 Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "/images/off2.gif")
+                OldImage.Dispose()
                 MsgBox("MP3ファイルが取込みできませんでした", , "エラー")
             End Try
 
@@ -183,7 +185,9 @@ Partial Public Class Form1
             ' Unlike a manual stop, reaching the end leaves Lb_PowA at its last value.
             If PGNo = Pr_LSIZE Then '''終了
                 AutoStartF.Text = 0 '制御停止
+                Dim OldImage As Image = Bt_AutoStart.Image
                 Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "/images/off2.gif")
+                OldImage.Dispose()
                 Tx_zidou.Text = "停　止"
                 Tx_zidou.ForeColor = Color.Red
             End If
@@ -321,14 +325,18 @@ Partial Public Class Form1
             AutoStartF.Text = 1
             Au_C1.Text = 0
             au_pf.Text = 0
+            Dim OldImage As Image = Bt_AutoStart.Image
             Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "/images/on2.gif")
+            OldImage.Dispose()
             Tx_zidou.Text = "自動運転"
             Tx_zidou.ForeColor = Color.Blue
         ElseIf AutoStartF.Text = 1 Then
             ' A manual stop also drops Lb_PowA to 0.
             Lb_PowA.Text = 0
             AutoStartF.Text = 0
+            Dim OldImage As Image = Bt_AutoStart.Image
             Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "/images/off2.gif")
+            OldImage.Dispose()
             Tx_zidou.Text = "停　止"
             Tx_zidou.ForeColor = Color.Red
         End If

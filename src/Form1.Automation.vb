@@ -412,7 +412,7 @@ Partial Public Class Form1
         音楽１再生()
     End Sub
 
-    Private Sub BT_PS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_PS.Click
+    Private Sub Bt_PS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_PS.Click
         音楽１停止()
     End Sub
 

@@ -318,7 +318,7 @@ Partial Public Class Form1
         Dim Bytes As Integer
         ' Read the waiting data and pass each byte on
         Dim d As MyDelegate
-        d = AddressOf AddTextHex2
+        d = AddressOf RxByte
         Bytes = SerialPort1.BytesToRead
 
         ' With 0 bytes waiting, this is an empty array and the loop does nothing.
@@ -329,17 +329,17 @@ Partial Public Class Form1
             SerialPort1.Read(comBuffer, 0, Bytes)
             For index As Integer = 0 To comBuffer.Length - 1
                 ' This handler runs off the UI thread, so each byte is passed through Invoke
-                ' because AddTextHex2 writes to controls.
+                ' because RxByte writes to controls.
                 Invoke(d, comBuffer(index))
             Next
         Catch ex As Exception
             Dim d2 As MyDelegate2
-            d2 = AddressOf TXeroor
+            d2 = AddressOf RxError
             Me.Invoke(d2)
         End Try
     End Sub
 
-    Public Sub TXeroor()
+    Public Sub RxError()
 
     End Sub
     ''' <summary>
@@ -347,7 +347,7 @@ Partial Public Class Form1
     ''' bytes. F_Rx2 holds the next state and F_Rx1 the current one, so any byte other than 253 in
     ''' state 0 is dropped until a marker arrives.
     ''' </summary>
-    Private Sub AddTextHex2(ByVal ivalue As Integer)
+    Private Sub RxByte(ByVal ivalue As Integer)
         Dim iRxData As Byte
         Dim Sbin11_2 As String
         Dim Sbin() As Byte

@@ -141,17 +141,17 @@ Partial Public Class Form1
         ' Lb_PowUP is 1 only while the button is held, and MouseUp returns it to 0.
         Lb_PowUP.Text = 1
     End Sub
-    Private Sub Bt_powU_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bt_PowUP.MouseUp
+    Private Sub Bt_PowUP_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bt_PowUP.MouseUp
         Bt_PowUP.BackColor = Color.FromArgb(255, 255, 255)
         Lb_PowUP.Text = 0
     End Sub
 
     '▼ボタンのマウス▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲
-    Private Sub Bt_powD_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bt_PowDOWN.MouseDown
+    Private Sub Bt_PowDOWN_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bt_PowDOWN.MouseDown
         Bt_PowDOWN.BackColor = Color.Lime
         Lb_PowDOWN.Text = 1
     End Sub
-    Private Sub Bt_powD_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bt_PowDOWN.MouseUp
+    Private Sub Bt_PowDOWN_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bt_PowDOWN.MouseUp
         Bt_PowDOWN.BackColor = Color.FromArgb(255, 255, 255)
         Lb_PowDOWN.Text = 0
     End Sub

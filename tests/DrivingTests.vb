@@ -9,19 +9,19 @@ Public Class DrivingTests
             board("Lb_PowA").Text = "99"
             board.Raise("Pow_T1_Tick", 2)
             Assert.Equal("100", board("Lb_PowA").Text)
-            board.Raise("Bt_powU_MouseUp")
+            board.Raise("Bt_PowUP_MouseUp")
             board.Raise("Pow_T1_Tick")
             Assert.Equal("100", board("Lb_PowA").Text)
 
             board.Item(Of ComboBox)("CBox2").SelectedItem = "10"
             board("Lb_PowA").Text = "12"
-            board.Raise("Bt_powD_MouseDown")
+            board.Raise("Bt_PowDOWN_MouseDown")
             board.Raise("Pow_T1_Tick", 3)
             Assert.Equal("10", board("Lb_PowA").Text)
             board("Lb_PowA").Text = "5"
             board.Raise("Pow_T1_Tick")
             Assert.Equal("10", board("Lb_PowA").Text)
-            board.Raise("Bt_powD_MouseUp")
+            board.Raise("Bt_PowDOWN_MouseUp")
 
             board.Raise("Bt_PowSTOP_MouseDown")
             Assert.Equal("0", board("Lb_PowA").Text)

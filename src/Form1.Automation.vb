@@ -205,14 +205,12 @@ Partial Public Class Form1
         End If
 
         Dim Selectitem As Integer
-        Dim text2 As String
 
         Selectitem = Program_List.SelectedIndex
         If Selectitem = -1 Then
             Exit Sub
         End If
-        text2 = Program_List.Text
-        Program_Name.Text = text2
+        Program_Name.Text = Program_List.Text
         ファイル内データ表示()
     End Sub
 
@@ -357,12 +355,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub プログラム再生()
-        Dim musicNo As String
-
-        musicNo = Au_music.Text
         ' Double quotes are stripped because the name goes inside a quoted MCI path, where a quote
         ' would end the path early.
-        Dim wavFileName As String = "MP3\" & musicNo.Replace("""", "")
+        Dim wavFileName As String = "MP3\" & Au_music.Text.Replace("""", "")
 
         'wavファイルを開きaliasNameという名前を付ける
         Dim cmd As String = "open """ & wavFileName & """ alias " & aliasName
@@ -374,14 +369,13 @@ Partial Public Class Form1
     End Sub
 
     Private Sub 音楽１再生()
-        Dim musicNo, wavFileName As String
+        Dim wavFileName As String
         If ListBox2.SelectedIndex = -1 Then
             MsgBox("MP3ファイルを選択して下さい", , "エラー")
             Exit Sub
         End If
 
-        musicNo = ListBox2.Text
-        wavFileName = "MP3\" & musicNo
+        wavFileName = "MP3\" & ListBox2.Text
 
         'wavファイルを開きaliasNameという名前を付ける
         Dim cmd As String = "open """ & wavFileName & """ alias " & aliasName

@@ -160,8 +160,7 @@ Partial Public Class Form1
         Dim ArrayComPort(30) As String
 
         Dim HitC As Integer = 0
-        Dim HitC1 As Integer = 0
-        HitC1 = Lb_com1.Text()
+        Dim HitC1 As Integer = Lb_com1.Text
 
         For Each PossPort As String In My.Computer.Ports.SerialPortNames
             Lb_com2.Text = PossPort
@@ -259,11 +258,11 @@ Partial Public Class Form1
         Tx_PowD.Text = PowHZ & "%"
         'bit_4_5.text /////////////////////////FR
         If bit4_5.Text = 0 Then
-            P_RFa.BackColor = (Color.FromArgb(255, 128, 0))
-            P_RFb.BackColor = (Color.FromArgb(255, 224, 192))
+            P_RFa.BackColor = Color.FromArgb(255, 128, 0)
+            P_RFb.BackColor = Color.FromArgb(255, 224, 192)
         ElseIf bit4_5.Text = 1 Then
-            P_RFb.BackColor = (Color.FromArgb(255, 128, 0))
-            P_RFa.BackColor = (Color.FromArgb(255, 224, 192))
+            P_RFb.BackColor = Color.FromArgb(255, 128, 0)
+            P_RFa.BackColor = Color.FromArgb(255, 224, 192)
         End If
 
         ' A new CBox10 value applies from the next tick. At 100 ms, a ramp from 0 to 100% takes 10
@@ -284,7 +283,7 @@ Partial Public Class Form1
 
             ' Lb_com3 holds the name copied on a mouse click in COM_List.
             SerialPort1.PortName = Lb_com3.Text
-            SerialPort1.BaudRate = "9600"
+            SerialPort1.BaudRate = 9600
             SerialPort1.Parity = IO.Ports.Parity.None
 
 
@@ -396,7 +395,7 @@ Partial Public Class Form1
                     Rbit11_2.Text = 0
                     Poi_1.Text = 0
                     Poi_2.Text = 0
-                    P_Move.BackColor = (Color.FromArgb(255, 230, 230))
+                    P_Move.BackColor = Color.FromArgb(255, 230, 230)
                 End If
             End If
 

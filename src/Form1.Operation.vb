@@ -91,10 +91,7 @@ Partial Public Class Form1
                     TxData3, _
                     TxData5, _
                     TxData6}
-                Dim Data() As Byte = aryDataS
-                Dim offset As Integer = 0
-                Dim count As Integer = Data.Length
-                SerialPort1.Write(Data, offset, count)
+                SerialPort1.Write(aryDataS, 0, aryDataS.Length)
 
             End If
         End If
@@ -339,9 +336,7 @@ Partial Public Class Form1
         End If
 
         '選択されているアイテムの文字列を取得
-        Dim s As String
-        s = Program_List.Text
-        Program_Name.Text = s                       '変数名に値（ポイント名）
+        Program_Name.Text = Program_List.Text       '変数名に値（ポイント名）
 
         ファイル内データ表示()
     End Sub
@@ -353,10 +348,9 @@ Partial Public Class Form1
 
         Dim Pa_tf As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
         Try
-            Dim Pro_Namae As String = Program_Name.Text
             ' The selected list text is joined onto this relative path, so it must be the bare
             ' file name. The path resolves against the current directory, not StartupPath.
-            Dim Pro_FilePath As String = "program\" & Pro_Namae
+            Dim Pro_FilePath As String = "program\" & Program_Name.Text
             '－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－
 
             Dim Pa_aryRead As String()      'readfields用の文字配列 列数は0からカウント
@@ -448,11 +442,8 @@ Partial Public Class Form1
 
                     ElseIf DSP1(l, 0) = "td" Then
                         DataPro = "時刻"
-                        Dim jikan As String = DSP1(l, 1)
-                        Dim jikannaga As Integer = jikan.Length
-
                         ' Only the length is checked, exactly 8 characters, not the content.
-                        If jikannaga = 8 Then
+                        If DSP1(l, 1).Length = 8 Then
                         Else
                             Su04In = "※記述エラー"
                             Au_ok.Text = 1
@@ -528,10 +519,9 @@ Partial Public Class Form1
 
                     'この上の文字枠＋１にて統一　プログラム指示
 
-                    Dim PGmoji As String = DSP1(l, 0)           '文字数を確認する元のテキスト
                     ' One-letter keys are padded to two characters so the columns line up: "t"
                     ' becomes "t ", and "pw" is unchanged.
-                    Dim DSPis02 As String = PGmoji.PadRight(2, " "c)       'DSPにプログラムデータを書く 枠数を指定
+                    Dim DSPis02 As String = DSP1(l, 0).PadRight(2, " "c)   'DSPにプログラムデータを書く 枠数を指定
 
                     Tx_Program.AppendText(qr & " : " & DSPis02 & "【" & DataPro & " " & DSP1(l, 1) & "】　" & Su04In)
 

@@ -193,7 +193,7 @@ Partial Public Class Form1
             HitC2 += 1
             COM_C1.Text = HitC2
             If COM_C1.Text = 6 Then
-                MsgBox("基板との通信ができません" & Chr(13) & Chr(10) & "接続を確認して下さい", vbOKOnly, "通信エラー")
+                MsgBox("基板との通信ができません" & vbCrLf & "接続を確認して下さい", vbOKOnly, "通信エラー")
                 COM_F1.Text = 0
                 F_Tx1.Text = 0
                 Lb_PowA.Text = 0

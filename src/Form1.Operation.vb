@@ -139,7 +139,7 @@ Partial Public Class Form1
         Lb_PowUP.Text = 1
     End Sub
     Private Sub Bt_PowUP_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bt_PowUP.MouseUp
-        Bt_PowUP.BackColor = Color.FromArgb(255, 255, 255)
+        Bt_PowUP.BackColor = Color.White
         Lb_PowUP.Text = 0
     End Sub
 
@@ -149,7 +149,7 @@ Partial Public Class Form1
         Lb_PowDOWN.Text = 1
     End Sub
     Private Sub Bt_PowDOWN_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bt_PowDOWN.MouseUp
-        Bt_PowDOWN.BackColor = Color.FromArgb(255, 255, 255)
+        Bt_PowDOWN.BackColor = Color.White
         Lb_PowDOWN.Text = 0
     End Sub
 
@@ -198,7 +198,7 @@ Partial Public Class Form1
         If Rbit11_2.Text = 0 Then
             '反対側のボタンをクリアしておく
             Bt_P1a.BackColor = Color.Lime
-            Bt_P1b.BackColor = Color.FromArgb(255, 255, 255)
+            Bt_P1b.BackColor = Color.White
             ' The buttons recolor even with the port closed, but the bits and the busy flag are
             ' set only when it is open.
             If SerialPort1.IsOpen Then
@@ -225,7 +225,7 @@ Partial Public Class Form1
         If Rbit11_2.Text = 0 Then
             '反対側のボタンをクリアしておく
             Bt_P1b.BackColor = Color.Lime
-            Bt_P1a.BackColor = Color.FromArgb(255, 255, 255)
+            Bt_P1a.BackColor = Color.White
             If SerialPort1.IsOpen Then
                 bit4_0.Text = 0
                 bit4_1.Text = 1
@@ -248,7 +248,7 @@ Partial Public Class Form1
         If Rbit11_2.Text = 0 Then
             '反対側のボタンをクリアしておく
             Bt_P2a.BackColor = Color.Lime
-            Bt_P2b.BackColor = Color.FromArgb(255, 255, 255)
+            Bt_P2b.BackColor = Color.White
             If SerialPort1.IsOpen Then
                 ' Turnout 2 uses bit4_2 and bit4_3 the same way.
                 bit4_2.Text = 1
@@ -272,7 +272,7 @@ Partial Public Class Form1
         If Rbit11_2.Text = 0 Then
             '反対側のボタンをクリアしておく
             Bt_P2b.BackColor = Color.Lime
-            Bt_P2a.BackColor = Color.FromArgb(255, 255, 255)
+            Bt_P2a.BackColor = Color.White
             If SerialPort1.IsOpen Then
                 bit4_2.Text = 0
                 bit4_3.Text = 1

@@ -120,14 +120,14 @@ Partial Public Class Form1
     '// **************************************
 
     Private Sub Henkan10_2()
-        Dim Data9 As Integer = Henkan2_in.Text
+        Dim Value As Integer = Henkan2_in.Text
         ' The binary digits are kept as a string, so 5 becomes "101".
-        Dim Data8 As String = System.Convert.ToString(Data9, 2)
+        Dim Digits As String = System.Convert.ToString(Value, 2)
 
         ' Inputs from 0 to 255 give eight digits. Larger values give longer strings, which PadLeft
         ' leaves unchanged.
-        Data8 = Data8.PadLeft(8, "0"c)
-        Henkan2_out.Text = Data8
+        Digits = Digits.PadLeft(8, "0"c)
+        Henkan2_out.Text = Digits
     End Sub
 
     '//05/29
@@ -412,17 +412,17 @@ Partial Public Class Form1
             ' one bad row makes the whole file NG.
             Au_ok.Text = 0
             '－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－
-            Dim qr As String = "0000"
+            Dim NoText As String = "0000"
             Dim l As Integer
             Dim No As Integer = 1
             l = 0
             For l = 0 To Pa_gyou
 
                 ' No starts at 1, so row 0 displays as "0001".
-                qr = No
-                qr = qr.PadLeft(4, "0"c)
+                NoText = No
+                NoText = NoText.PadLeft(4, "0"c)
 
-                Dim Su04In As String = ""
+                Dim ErrorNote As String = ""
                 Try
                     Dim DataPro As String = "xx不明xx"
                     Dim Kind As String = ""
@@ -432,7 +432,7 @@ Partial Public Class Form1
                         ' than 記述エラー. Numbers up to 100 pass.
                         If DSP1(l, 1) <= 100 Then
                         Else
-                            Su04In = "※記述エラー"
+                            ErrorNote = "※記述エラー"
                             Au_ok.Text = 1
                         End If
                         DataPro = "パワー"
@@ -445,7 +445,7 @@ Partial Public Class Form1
                         ' Only the length is checked, exactly 8 characters, not the content.
                         If DSP1(l, 1).Length = 8 Then
                         Else
-                            Su04In = "※記述エラー"
+                            ErrorNote = "※記述エラー"
                             Au_ok.Text = 1
                         End If
 
@@ -454,7 +454,7 @@ Partial Public Class Form1
                         If DSP1(l, 1) = "1" Then
                         ElseIf DSP1(l, 1) = "0" Then
                         Else
-                            Su04In = "※記述エラー"
+                            ErrorNote = "※記述エラー"
                             Au_ok.Text = 1
                         End If
 
@@ -467,7 +467,7 @@ Partial Public Class Form1
                         ElseIf DSP1(l, 1) = "a" Then
                         ElseIf DSP1(l, 1) = "b" Then
                         Else
-                            Su04In = "※記述エラー"
+                            ErrorNote = "※記述エラー"
                             Au_ok.Text = 1
                         End If
 
@@ -476,7 +476,7 @@ Partial Public Class Form1
                         If DSP1(l, 1) = "1" Then
                         ElseIf DSP1(l, 1) = "2" Then
                         Else
-                            Su04In = "※記述エラー"
+                            ErrorNote = "※記述エラー"
                             Au_ok.Text = 1
                         End If
 
@@ -486,7 +486,7 @@ Partial Public Class Form1
                         ' non-numeric text goes to the Catch.
                         If DSP1(l, 1) >= 0 Then
                         Else
-                            Su04In = "※記述エラー"
+                            ErrorNote = "※記述エラー"
                             Au_ok.Text = 1
                         End If
 
@@ -508,12 +508,12 @@ Partial Public Class Form1
                         ElseIf DSP1(l, 1) = "5" Then
                         ElseIf DSP1(l, 1) = "6" Then
                         Else
-                            Su04In = "※記述エラー"
+                            ErrorNote = "※記述エラー"
                             Au_ok.Text = 1
                         End If
 
                     Else
-                        Su04In = "※記述エラー"
+                        ErrorNote = "※記述エラー"
                         Au_ok.Text = 1
                     End If
 
@@ -523,13 +523,13 @@ Partial Public Class Form1
                     ' becomes "t ", and "pw" is unchanged.
                     Dim DSPis02 As String = DSP1(l, 0).PadRight(2, " "c)   'DSPにプログラムデータを書く 枠数を指定
 
-                    Tx_Program.AppendText(qr & " : " & DSPis02 & "【" & DataPro & " " & DSP1(l, 1) & "】　" & Su04In)
+                    Tx_Program.AppendText(NoText & " : " & DSPis02 & "【" & DataPro & " " & DSP1(l, 1) & "】　" & ErrorNote)
 
                     Tx_Program.AppendText(System.Environment.NewLine)
 
                     No = No + 1
                 Catch
-                    Tx_Program.AppendText(qr & " : " & "※ ,(ｶﾝﾏ) 区切ｴﾗｰ")
+                    Tx_Program.AppendText(NoText & " : " & "※ ,(ｶﾝﾏ) 区切ｴﾗｰ")
                     Tx_Program.AppendText(System.Environment.NewLine)
 
                     Au_ok.Text = 1

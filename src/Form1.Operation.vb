@@ -425,7 +425,6 @@ Partial Public Class Form1
                 Dim ErrorNote As String = ""
                 Try
                     Dim DataPro As String = "xx不明xx"
-                    Dim Kind As String = ""
                     If DSP1(l, 0) = "pw" Then
                         ' Comparing a field to a number converts the text. Non-numeric text throws
                         ' and lands in the Catch below, so that line shows as a comma error rather
